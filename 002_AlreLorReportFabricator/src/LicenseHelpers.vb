@@ -15,15 +15,15 @@ Public Class LicenseHelpers
   Private Shared Sub SetDatesFirstRun()
     If MyAppSettings.GetAppConfig("DFR", True).Length = 0 Then
       m_IsFirstRun = True
-      MyAppSettings.SetAppConfig("DFR", DateTime.Now.ToString("yyyy-MM-dd hh:mm:ss"), True)
+      MyAppSettings.SetAppConfig("DFR", DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss"), True)
     End If
     If MyAppSettings.GetAppConfig("DFR_" & MyAppContext.ApplicationVersionMajor, True).Length = 0 Then
       m_IsFirstRunMajorVersion = True
-      MyAppSettings.SetAppConfig("DFR_" & MyAppContext.ApplicationVersionMajor, DateTime.Now.ToString("yyyy-MM-dd hh:mm:ss"), True)
+      MyAppSettings.SetAppConfig("DFR_" & MyAppContext.ApplicationVersionMajor, DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss"), True)
     End If
     If MyAppSettings.GetAppConfig("DFR_" & MyAppContext.ApplicationVersionShort, True).Length = 0 Then
       m_IsFirstRunLastVersion = True
-      MyAppSettings.SetAppConfig("DFR_" & MyAppContext.ApplicationVersionShort, DateTime.Now.ToString("yyyy-MM-dd hh:mm:ss"), True)
+      MyAppSettings.SetAppConfig("DFR_" & MyAppContext.ApplicationVersionShort, DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss"), True)
     End If
   End Sub
 
@@ -159,7 +159,7 @@ Public Class LicenseHelpers
         If x.Length > 0 Then
           Return DateTime.Parse(x)
         End If
-        MyAppSettings.SetAppConfig("DFR", DateTime.Now.ToString("yyyy-MM-dd hh:mm:ss"), True)
+        MyAppSettings.SetAppConfig("DFR", DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss"), True)
       Catch
         If Debugger.IsAttached Then Throw
       End Try

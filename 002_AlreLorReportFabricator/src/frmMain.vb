@@ -432,7 +432,7 @@ Public Class frmMain
     Public Function CreateReportDesignerForm() As frmReportDesign
         Dim frm As New frmReportDesign()
         frm.WindowState = FormWindowState.Maximized
-        Return frmReportDesign
+        Return frm
     End Function
 
     Private Sub OpenDesigner()
