@@ -21,6 +21,15 @@ Public Module ExtensionsModule
     End Sub
 
     ''' <summary>
+    ''' The same for code inside a control or form, where VB binds a plain UIThread(control, action)
+    ''' call to Me: runs the action on the given control's thread.
+    ''' </summary>
+    <Extension>
+    Public Sub UIThread(caller As Control, control As Control, action As Action)
+        UIThread(control, action)
+    End Sub
+
+    ''' <summary>
     ''' Breaks lines longer than width at spaces; the text's own line breaks are kept.
     ''' </summary>
     <Extension>

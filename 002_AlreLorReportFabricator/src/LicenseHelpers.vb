@@ -413,7 +413,7 @@ Public Class LicenseHelpers
 
   Public Shared Sub CreateSerialsFile(ByVal FileName As String, ByVal NumberOfCodes As Integer)
     Dim SerialsList As New List(Of String)
-    Dim NumRand As New Security.Cryptography.RNGCryptoServiceProvider()
+    Dim NumRand As New System.Security.Cryptography.RNGCryptoServiceProvider()
     For c As Integer = 1 To NumberOfCodes
       Dim RandomBytes(7) As Byte
       NumRand.GetBytes(RandomBytes)

@@ -244,7 +244,7 @@ Public Class frmMain
             If MyAppSettings.WriteOutputWindowToLogFile Then
                 ' Colons are replaced because Windows file names cannot contain them. The log is
                 ' written before the command-line check, so silent closes also save it.
-                File.WriteAllText(Path.Combine(MyAppSettings.OtherOptions.LplAppDataFolder, "LplOutput." & DateTime.Now.ToString.Replace(":", "-") & ".html"), Output.RichEditControl1.HtmlText)
+                File.WriteAllText(Path.Combine(MyAppSettings.OtherOptions.LplAppDataFolder, "LplOutput." & DateTime.Now.ToString.Replace(":", "-").Replace("/", "-") & ".html"), Output.RichEditControl1.HtmlText)
             End If
 
             If CommandLine.Arguments.Count > 0 Then

@@ -44,18 +44,18 @@ Public Class ucOutputWindow
     End Sub
 
     Private Sub Append(text As String, color As Color, bold As Boolean)
-        UIThread(RichEditControl1,
-                 Sub()
-                     With RichEditControl1
-                         .SelectionStart = .TextLength
-                         .SelectionLength = 0
-                         .SelectionColor = color
-                         .SelectionFont = New Font(.Font, If(bold, FontStyle.Bold, FontStyle.Regular))
-                         .AppendText(text)
-                         .SelectionStart = .TextLength
-                         .ScrollToCaret()
-                     End With
-                 End Sub)
+        RichEditControl1.UIThread(
+            Sub()
+                With RichEditControl1
+                    .SelectionStart = .TextLength
+                    .SelectionLength = 0
+                    .SelectionColor = color
+                    .SelectionFont = New Font(.Font, If(bold, FontStyle.Bold, FontStyle.Regular))
+                    .AppendText(text)
+                    .SelectionStart = .TextLength
+                    .ScrollToCaret()
+                End With
+            End Sub)
     End Sub
 
 End Class
