@@ -395,11 +395,11 @@ Public Class Helpers
     End Function
 
     Public Shared Sub CreateFolderRecursive(path As String)
-        Dim arr = path.Split("\"c)
+        Dim arr = path.Split("\"c, "/"c)
         Dim tmp As New StringBuilder
         tmp.Append(arr(0))
         For i As Integer = 1 To arr.Length - 1
-            tmp.Append("\")
+            tmp.Append(IO.Path.DirectorySeparatorChar)
             tmp.Append(arr(i))
 
             If Not Directory.Exists(tmp.ToString) Then

@@ -7,6 +7,7 @@ Public Class frmAbout
     Friend WithEvents btnOK As DevExpress.XtraEditors.SimpleButton
 
     Public Sub New()
+        Me.Name = "frmAbout"
         Me.Text = "About " & ApplicationName
         Me.FormBorderStyle = FormBorderStyle.FixedDialog
         Me.MaximizeBox = False

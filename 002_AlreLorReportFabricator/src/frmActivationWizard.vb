@@ -15,6 +15,7 @@ Public Class frmActivationWizard
     Private m_Index As Integer
 
     Public Sub New()
+        Me.Name = "frmActivationWizard"
         Me.Text = ApplicationName & " - Activation"
         Me.FormBorderStyle = FormBorderStyle.FixedDialog
         Me.MaximizeBox = False

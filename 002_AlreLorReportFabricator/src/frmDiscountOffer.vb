@@ -24,18 +24,19 @@ Public Class frmDiscountOffer
     End Property
 
     Public Sub New()
+        Me.Name = "frmDiscountOffer"
         Me.Text = "Special offer - " & ApplicationName
         Me.FormBorderStyle = FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.ShowInTaskbar = False
-        Me.ClientSize = New Size(420, 150)
+        Me.ClientSize = New Size(460, 150)
 
         lblDiscount = New DevExpress.XtraEditors.LabelControl With {.Name = "lblDiscount", .AutoSize = True, .Location = New Point(20, 25),
                                                                    .Font = New Font(Me.Font.FontFamily, 11.0F, FontStyle.Bold)}
         btnBuyNow = New DevExpress.XtraEditors.SimpleButton With {.Name = "btnBuyNow", .Text = "Buy Now", .Size = New Size(110, 28), .Location = New Point(20, 70)}
-        btnOK = New DevExpress.XtraEditors.SimpleButton With {.Name = "btnOK", .Text = "OK", .DialogResult = DialogResult.OK, .Size = New Size(90, 28), .Location = New Point(210, 110)}
-        btnCancel = New DevExpress.XtraEditors.SimpleButton With {.Name = "btnCancel", .Text = "Cancel", .DialogResult = DialogResult.Cancel, .Size = New Size(90, 28), .Location = New Point(310, 110)}
+        btnOK = New DevExpress.XtraEditors.SimpleButton With {.Name = "btnOK", .Text = "OK", .DialogResult = DialogResult.OK, .Size = New Size(90, 28), .Location = New Point(250, 110)}
+        btnCancel = New DevExpress.XtraEditors.SimpleButton With {.Name = "btnCancel", .Text = "Cancel", .DialogResult = DialogResult.Cancel, .Size = New Size(90, 28), .Location = New Point(350, 110)}
         Me.Controls.AddRange(New Control() {lblDiscount, btnBuyNow, btnOK, btnCancel})
         Me.AcceptButton = btnOK
         Me.CancelButton = btnCancel

@@ -7,6 +7,7 @@ Public Class frmPrintPreview
     Friend WithEvents DocumentViewer1 As DevExpress.XtraPrinting.Preview.DocumentViewer
 
     Public Sub New()
+        Me.Name = "frmPrintPreview"
         DocumentViewer1 = New DevExpress.XtraPrinting.Preview.DocumentViewer With {.Name = "DocumentViewer1", .Dock = DockStyle.Fill}
         Me.Controls.Add(DocumentViewer1)
         Me.ClientSize = New Size(800, 600)

@@ -5,6 +5,7 @@ Public Class frmSplashScreen
     Inherits DevExpress.XtraSplashScreen.SplashScreen
 
     Public Sub New()
+        Me.Name = "frmSplashScreen"
         Me.FormBorderStyle = FormBorderStyle.None
         Me.StartPosition = FormStartPosition.CenterScreen
         Me.ShowInTaskbar = False

@@ -46,7 +46,6 @@ Namespace DevExpress.XtraBars.Docking
         End Sub
     End Class
 
-    ' Puts its root panels on its Form (docked inside the ribbon and status bar, around the fill area).
     Public Class DockManager
         Inherits Component
         Implements ISupportInitialize
@@ -80,7 +79,7 @@ Namespace DevExpress.XtraBars.Docking
             End Set
         End Property
 
-        Public ReadOnly Property Panels As IEnumerable(Of DockPanel)
+        Friend ReadOnly Property Panels As IEnumerable(Of DockPanel)
             Get
                 Return HiddenPanels.Concat(SavedVisiblePanels).Distinct()
             End Get
@@ -103,7 +102,6 @@ Namespace DevExpress.XtraBars.Docking
             ArrangeDocking(m_Form)
         End Sub
 
-        ' Orders the form's children so that fill controls (e.g. the MDI client) dock last, dock panels next, the rest first.
         Friend Shared Sub ArrangeDocking(form As Control)
             If form Is Nothing Then Return
             Dim kids = form.Controls.Cast(Of Control)().ToList()
@@ -116,7 +114,6 @@ Namespace DevExpress.XtraBars.Docking
         End Sub
     End Class
 
-    ' A panel with a caption bar; Visibility shows, hides or collapses it (AutoHide: only the caption, a click on it expands it).
     Public Class DockPanel
         Inherits Panel
 
@@ -402,11 +399,6 @@ Namespace DevExpress.XtraBars.Docking2010.Views
                 If Changed IsNot Nothing Then Changed()
             End Set
         End Property
-        Public ReadOnly Property Caption As String
-            Get
-                Return Form.Text
-            End Get
-        End Property
     End Class
 
     Public Class BaseView
@@ -437,7 +429,6 @@ Namespace DevExpress.XtraBars.Docking2010.Views.Tabbed
         End Sub
     End Class
 
-    ' Shows each added form maximised in the MDI client, with a strip of document tabs above it.
     Public Class TabbedView
         Inherits BaseView
 

@@ -328,6 +328,7 @@ Namespace DevExpress.XtraReports.UserDesigner
                 Case ReportCommand.SaveFile, ReportCommand.SaveAll : m_Controller.Save()
                 Case ReportCommand.SaveFileAs : m_Controller.SaveAs()
                 Case ReportCommand.Close : m_Controller.CloseReport()
+                Case ReportCommand.Exit : If m_Controller.Form IsNot Nothing Then m_Controller.Form.Close()
             End Select
         End Sub
 
@@ -339,7 +340,7 @@ Namespace DevExpress.XtraReports.UserDesigner
                 Dim item = TryCast(o, CommandBarItem)
                 If item Is Nothing Then Continue For
                 Select Case item.Command
-                    Case ReportCommand.NewReport, ReportCommand.NewReportWizard, ReportCommand.OpenFile
+                    Case ReportCommand.NewReport, ReportCommand.NewReportWizard, ReportCommand.OpenFile, ReportCommand.Exit
                         item.Enabled = True
                     Case ReportCommand.SaveFile, ReportCommand.SaveAll, ReportCommand.SaveFileAs, ReportCommand.Close
                         item.Enabled = hasReport

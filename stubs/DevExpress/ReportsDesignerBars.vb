@@ -19,6 +19,7 @@ Namespace DevExpress.XtraReports.UserDesigner
         Close
         Copy
         Cut
+        [Exit]
         FontBold
         FontItalic
         FontUnderline
@@ -88,6 +89,8 @@ Namespace DevExpress.XtraReports.UserDesigner
     Public Class BarDockPanelsListItem
         Inherits DevExpress.XtraBars.BarButtonItem
         Public Property ShowDockPanels As Boolean
+        Public Property ShowToolbars As Boolean
+        Public Property ShowCustomizationItem As Boolean
     End Class
 
     Public Class XRDesignBarButtonGroup

@@ -223,7 +223,6 @@ Namespace DevExpress.XtraBars.Ribbon
         Public ReadOnly Property Gallery As RibbonGallery
     End Class
 
-    ' Shows the pages as top menus (one per visible page, groups separated), the application menu and the quick toolbar.
     Public Class RibbonControl
         Inherits MenuStrip
         Implements ISupportInitialize
@@ -240,6 +239,15 @@ Namespace DevExpress.XtraBars.Ribbon
             ExpandCollapseItem = New BarButtonItem() With {.Name = "ExpandCollapseItem", .Visibility = BarItemVisibility.Never}
             Dock = DockStyle.Top
         End Sub
+
+        Protected Overrides Sub SetBoundsCore(x As Integer, y As Integer, width As Integer, height As Integer, specified As BoundsSpecified)
+            MyBase.SetBoundsCore(x, y, width, FitHeight(Me, height), specified)
+        End Sub
+
+        Friend Shared Function FitHeight(strip As ToolStrip, height As Integer) As Integer
+            Dim h = strip.GetPreferredSize(New Size(Math.Max(strip.Width, 1), 0)).Height
+            Return If(h > 0, h, height)
+        End Function
 
         Public Shadows ReadOnly Property Items As BarItems
             Get
@@ -272,7 +280,6 @@ Namespace DevExpress.XtraBars.Ribbon
             If m_InitCount = 0 Then RefreshItems()
         End Sub
 
-        ' Raises the item's ItemClick and then the ribbon's ItemClick, as a click on the item's menu entry does.
         Public Sub PerformClick(item As BarItem)
             ClickLink(item, Nothing)
         End Sub
@@ -313,7 +320,6 @@ Namespace DevExpress.XtraBars.Ribbon
             End Try
         End Sub
 
-        ' Rebuilds the shown menus from the pages, groups and links.
         Public Sub RefreshItems()
             m_Pending = False
             If IsDisposed Then Return
@@ -434,7 +440,6 @@ Namespace DevExpress.XtraBars.Ribbon
         End Sub
     End Class
 
-    ' Shows its links' captions (static items as labels, other items as links raising ItemClick).
     Public Class RibbonStatusBar
         Inherits StatusStrip
 
@@ -447,6 +452,10 @@ Namespace DevExpress.XtraBars.Ribbon
 
         Public Sub New()
             Dock = DockStyle.Bottom
+        End Sub
+
+        Protected Overrides Sub SetBoundsCore(x As Integer, y As Integer, width As Integer, height As Integer, specified As BoundsSpecified)
+            MyBase.SetBoundsCore(x, y, width, RibbonControl.FitHeight(Me, height), specified)
         End Sub
 
         Protected Overrides Sub OnHandleCreated(e As EventArgs)

@@ -37,7 +37,6 @@ End Namespace
 
 Namespace DevExpress.XtraBars.Helpers
 
-    ' Fills a gallery with the known skin names (Tag = name); a click on one makes it the default look and feel's skin.
     Public NotInheritable Class SkinHelper
         Private Sub New()
         End Sub

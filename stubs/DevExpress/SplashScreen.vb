@@ -23,7 +23,6 @@ Namespace DevExpress.XtraSplashScreen
         Public Property ClosingDelay As Integer
     End Class
 
-    ' Shows one splash or wait form at a time, non-modally, on the calling thread; closing from another thread is marshalled to the form's thread.
     Public Class SplashScreenManager
         Private Shared ReadOnly s_Lock As New Object()
         Private Shared s_Default As SplashScreenManager
@@ -164,7 +163,6 @@ Namespace DevExpress.XtraWaitForm
         End Sub
     End Class
 
-    ' Shows a caption, a description and a running progress bar.
     Public Class DemoWaitForm
         Inherits WaitForm
 

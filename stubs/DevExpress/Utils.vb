@@ -68,24 +68,11 @@ Namespace DevExpress.Utils
     End Class
 
     Public Class ImageCollectionImages
-        Private ReadOnly m_Images As New List(Of Image)()
         Private ReadOnly m_Keys As New Dictionary(Of Integer, String)()
 
         Public Sub SetKeyName(index As Integer, name As String)
             m_Keys(index) = name
         End Sub
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return m_Images.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(index As Integer) As Image
-            Get
-                Return If(index >= 0 AndAlso index < m_Images.Count, m_Images(index), Nothing)
-            End Get
-        End Property
     End Class
 
     Public Class ImageCollection

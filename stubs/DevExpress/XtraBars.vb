@@ -199,13 +199,6 @@ Namespace DevExpress.XtraBars
         End Sub
         Public ReadOnly Property Item As BarItem
         Public Property BeginGroup As Boolean
-        Public Property KeyTip As String
-        Public Property DropDownKeyTip As String
-        Public ReadOnly Property Caption As String
-            Get
-                Return Item.Caption
-            End Get
-        End Property
     End Class
 
     Public Class BarItemLinkCollection
@@ -222,10 +215,7 @@ Namespace DevExpress.XtraBars
         End Function
 
         Public Overloads Function Add(item As BarItem, beginGroup As Boolean, keyTip As String, dropDownKeyTip As String, flag As Boolean) As BarItemLink
-            Dim link = Add(item, beginGroup)
-            link.KeyTip = keyTip
-            link.DropDownKeyTip = dropDownKeyTip
-            Return link
+            Return Add(item, beginGroup)
         End Function
     End Class
 

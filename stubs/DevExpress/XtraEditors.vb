@@ -48,7 +48,6 @@ Namespace DevExpress.XtraEditors
         Inherits Button
     End Class
 
-    ' With AllowHtmlString, text such as "<href=URL>caption</href>" is shown as a link; a click on it raises HyperlinkClick.
     Public Class LabelControl
         Inherits Label
 
@@ -78,14 +77,12 @@ Namespace DevExpress.XtraEditors
             Return Regex.Replace(s, "<[^>]+>", "")
         End Function
 
-        ' The text as shown: tags removed.
         Public ReadOnly Property DisplayText As String
             Get
                 Return If(IsHtml, StripTags(Text), Text)
             End Get
         End Property
 
-        ' Raises HyperlinkClick for the first link in the text, as a click on it does; False when there is none.
         Public Function PerformHyperlinkClick() As Boolean
             If Not m_AllowHtml OrElse Text Is Nothing Then Return False
             Dim m = LinkPattern.Match(Text)
@@ -251,7 +248,6 @@ End Namespace
 
 Namespace DevExpress.XtraEditors.DXErrorProvider
 
-    ' Keeps one error text per control and shows them through a Windows Forms ErrorProvider.
     Public Class DXErrorProvider
         Inherits Component
         Implements ISupportInitialize

@@ -11,11 +11,13 @@ Public Class InstallerTests
     End Sub
 
     Private Shared Function RunProgram(home As String, ParamArray args() As String) As Integer
-        Dim info As New ProcessStartInfo("mono", """" & GetType(frmMain).Assembly.Location & """ " & String.Join(" ", args)) With {.UseShellExecute = False}
+        Dim info As New ProcessStartInfo("mono", """" & New Uri(GetType(frmMain).Assembly.CodeBase).LocalPath & """ " & String.Join(" ", args)) With {.UseShellExecute = False, .RedirectStandardError = True}
         info.EnvironmentVariables("HOME") = home
         info.EnvironmentVariables("XDG_CONFIG_HOME") = Path.Combine(home, ".config")
         Using p As Process = Process.Start(info)
+            Dim errors As String = p.StandardError.ReadToEnd()
             Assert.True(p.WaitForExit(60000), "The program did not exit.")
+            Assert.True(p.ExitCode = 0, errors)
             Return p.ExitCode
         End Using
     End Function

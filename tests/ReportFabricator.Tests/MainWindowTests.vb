@@ -29,7 +29,7 @@ Public Class MainWindowTests
         Dim output As String = OutputText()
         Assert.Contains("Application Report Fabricator Version 1.0.0 started on ", output)
         Assert.Contains("Free trial expires in 15 days.", output)
-        Assert.Equal("Office 2013", DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName)
+        Assert.Equal("Office 2013", TestEnvironment.StartSkin)
     End Sub
 
     <Fact>
@@ -65,11 +65,12 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub CheckForUpdatesStartsTheUpdater()
+    Public Sub CheckForUpdatesStartsTheUpdaterBesideTheProgram()
+        ' The updater ships beside the program; beside this test host there is none to start.
+        Assert.True(File.Exists(Path.Combine(Path.GetDirectoryName(New Uri(GetType(frmMain).Assembly.CodeBase).LocalPath), "updater.exe")))
         Dim before As Integer = ErrorLines()
         Click("Check for Updates")
-        Assert.Equal(before, ErrorLines())
-        Assert.True(File.Exists(Path.Combine(Path.GetDirectoryName(GetType(frmMain).Assembly.Location), "updater.exe")))
+        Assert.Equal(before + If(File.Exists(Path.Combine(Application.StartupPath, "updater.exe")), 0, 1), ErrorLines())
     End Sub
 
     <Fact>

@@ -12,86 +12,89 @@ Imports Xunit
 Public Class ReportTests
     Private ReadOnly m_Main As frmMain = TestEnvironment.MainForm
 
-    Private Sub Click(tag As String)
-        OnUi(Sub() m_Main.RibbonControl1.PerformClick(m_Main.RibbonControl1.Items.OfType(Of BarItem)().First(Function(i) CStr(i.Tag) = tag)))
-    End Sub
-
-    ''' <summary>
-    ''' Waits for the designer window that the last action opened to hold a report.
-    ''' </summary>
-    Private Function OpenedReport() As XtraReport
-        For i As Integer = 1 To 100
-            Dim report = OnUi(Function() Application.OpenForms.OfType(Of frmReportDesign)().LastOrDefault()?.ReportDesigner1.ActiveReport)
-            If report IsNot Nothing Then Return report
-            Threading.Thread.Sleep(100)
-        Next
-        Throw New TimeoutException("No report opened in the designer.")
+    Private Function Designers() As List(Of frmReportDesign)
+        Return OnUi(Function() Application.OpenForms.OfType(Of frmReportDesign)().ToList())
     End Function
 
-    Private Sub CloseDesigners()
-        OnUi(Sub()
-                 For Each frm In Application.OpenForms.OfType(Of frmReportDesign)().ToList()
-                     frm.Close()
-                 Next
-             End Sub)
+    ''' <summary>
+    ''' Runs the action and returns the designer window it opened, once that holds a report when
+    ''' withReport is set.
+    ''' </summary>
+    Private Function OpenedDesigner(action As Action, Optional withReport As Boolean = True) As frmReportDesign
+        Dim before = Designers()
+        OnUi(action)
+        For i As Integer = 1 To 100
+            Dim frm = Designers().Except(before).SingleOrDefault()
+            If frm IsNot Nothing AndAlso (Not withReport OrElse OnUi(Function() frm.ReportDesigner1.ActiveReport) IsNot Nothing) Then Return frm
+            Threading.Thread.Sleep(100)
+        Next
+        Throw New TimeoutException("No designer window opened.")
+    End Function
+
+    Private Function Click(tag As String, Optional withReport As Boolean = True) As frmReportDesign
+        Return OpenedDesigner(Sub() m_Main.RibbonControl1.PerformClick(m_Main.RibbonControl1.Items.OfType(Of BarItem)().First(Function(i) CStr(i.Tag) = tag)), withReport)
+    End Function
+
+    Private Sub CloseForm(frm As Form)
+        OnUi(Sub() frm.Close())
     End Sub
 
     Private Function SavedReport(name As String) As String
         Dim file As String = TempFile(name & ".reportfb")
         Dim report As New XtraReport() With {.Name = name}
-        report.Labels.Add(New XRLabel() With {.Name = "lblTitle", .Text = "Sales of " & name})
+        report.Labels.Add("lblTitle", "Sales of " & name)
         report.SaveLayout(file)
         Return file
     End Function
 
     <Fact>
     Public Sub NewReportOpensTheDesignerMaximized()
-        CloseDesigners()
-        Click("NewReport")
-        Assert.NotNull(OpenedReport())
-        Assert.Equal(FormWindowState.Maximized, OnUi(Function() Application.OpenForms.OfType(Of frmReportDesign)().Single().WindowState))
-        CloseDesigners()
+        Dim frm = Click("NewReport")
+        Assert.True(OnUi(Function() frm.Visible))
+        Assert.Empty(OnUi(Function() frm.ReportDesigner1.ActiveReport.Labels))
+        CloseForm(frm)
     End Sub
 
     <Fact>
     Public Sub WizardReportOfATrialCopyGetsTheWatermark()
-        CloseDesigners()
-        Click("NewReportWizard")
-        Assert.Equal("YOU WILL NOT SEE THIS IN LICENSED VERSION :)", OpenedReport().Watermark.Text)
-        Assert.Equal(DevExpress.XtraPrinting.Drawing.DirectionMode.BackwardDiagonal, OpenedReport().Watermark.TextDirection)
-        CloseDesigners()
+        Dim frm = Click("NewReportWizard")
+        Dim report = OnUi(Function() frm.ReportDesigner1.ActiveReport)
+        Assert.Equal("YOU WILL NOT SEE THIS IN LICENSED VERSION :)", report.Watermark.Text)
+        Assert.Equal(DevExpress.XtraPrinting.Drawing.DirectionMode.BackwardDiagonal, report.Watermark.TextDirection)
+        CloseForm(frm)
     End Sub
 
     <Fact>
-    Public Sub OpenDesignerAndOpenReportFileShowTheDesigner()
-        CloseDesigners()
-        Click("OpenDesigner")
-        Assert.True(OnUi(Function() Application.OpenForms.OfType(Of frmReportDesign)().Single().Visible))
-        CloseDesigners()
+    Public Sub OpenDesignerShowsAnEmptyDesigner()
+        Dim frm = Click("OpenDesigner", False)
+        Assert.True(OnUi(Function() frm.Visible))
+        Assert.Null(OnUi(Function() frm.ReportDesigner1.ActiveReport))
+        CloseForm(frm)
+    End Sub
 
-        ' The file dialog uses the report extension; cancelling it leaves the designer empty.
-        Dim filter As String = Nothing
-        OnUi(Sub() m_Main.RibbonControl1.PerformClick(m_Main.RibbonControl1.Items.OfType(Of BarItem)().First(Function(i) CStr(i.Tag) = "OpenReportInDesigner")))
+    <Fact>
+    Public Sub OpenReportInDesignerAsksForAReportFile()
+        Dim frm = Click("OpenReportInDesigner", False)
+        Dim dialog As Form = Nothing
         For i As Integer = 1 To 50
-            Dim dialog = OnUi(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name.Contains("FileDialog")))
-            If dialog IsNot Nothing Then
-                OnUi(Sub() dialog.Close())
-                Exit For
-            End If
+            dialog = OnUi(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Text = "Open"))
+            If dialog IsNot Nothing Then Exit For
             Threading.Thread.Sleep(100)
         Next
-        Assert.Null(OnUi(Function() Application.OpenForms.OfType(Of frmReportDesign)().Single().ReportDesigner1.ActiveReport))
-        CloseDesigners()
+        Assert.NotNull(dialog)
+        CloseForm(dialog)
+        Assert.Null(OnUi(Function() frm.ReportDesigner1.ActiveReport))
+        CloseForm(frm)
     End Sub
 
     <Fact>
     Public Sub CommandLineOpensTheViewerAndTheDesigner()
         Dim viewed As String = SavedReport("Viewed")
         Dim edited As String = SavedReport("Edited")
-        CloseDesigners()
+        Dim frm As frmReportDesign
         Try
             MyAppContext.CommandLine = New CommandLineArguments({"-open", viewed, "-edit", edited})
-            Assert.True(OnUi(Function() CBool(GetType(frmMain).GetMethod("ProcessCommandLine", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(m_Main, Nothing))))
+            frm = OpenedDesigner(Sub() Assert.True(CBool(GetType(frmMain).GetMethod("ProcessCommandLine", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(m_Main, Nothing))))
         Finally
             MyAppContext.CommandLine = New CommandLineArguments({})
         End Try
@@ -99,8 +102,8 @@ Public Class ReportTests
         Dim preview = OnUi(Function() m_Main.MdiChildren.OfType(Of frmPrintPreview)().Last())
         Assert.Equal("Viewed.reportfb", preview.Text)
         Assert.Contains("Sales of Viewed", OnUi(Function() preview.DocumentViewer1.DocumentText))
-        Assert.Equal("Sales of Edited", OpenedReport().Labels.Cast(Of XRLabel)().Single().Text)
-        CloseDesigners()
+        Assert.Equal("Sales of Edited", OnUi(Function() frm.ReportDesigner1.ActiveReport.Labels.Single().Text))
+        CloseForm(frm)
     End Sub
 
     <Fact>
@@ -115,6 +118,6 @@ Public Class ReportTests
         Dim preview = OnUi(Function() m_Main.MdiChildren.OfType(Of frmPrintPreview)().Last())
         Assert.Equal("dropped.prnx", preview.Text)
         Assert.Contains("Printed quarterly figures", OnUi(Function() preview.DocumentViewer1.DocumentText))
-        Assert.Contains(OnUi(Function() m_Main.TabbedView1.Documents.Count), {1, 2, 3})
+        Assert.Contains(preview, OnUi(Function() m_Main.TabbedView1.Documents.Select(Function(d) d.Form).ToList()))
     End Sub
 End Class

@@ -12,6 +12,11 @@ Imports Xunit
 Friend Module TestEnvironment
     Public ReadOnly Home As String = CreateHome()
     Private m_UiThread As Thread
+
+    ''' <summary>
+    ''' The skin the start applied.
+    ''' </summary>
+    Public StartSkin As String
     Private ReadOnly m_Started As New ManualResetEventSlim()
 
     Private Function CreateHome() As String
@@ -24,6 +29,7 @@ Friend Module TestEnvironment
         MyAppSettings.OtherOptions.LplAppDataFolder = Path.Combine(dir, "Report Fabricator", "AppData")
         MyAppSettings.OtherOptions.DefaultUserFilesFolder = Path.Combine(dir, "Report Fabricator")
         Directory.CreateDirectory(MyAppSettings.OtherOptions.DefaultUserFilesFolder)
+        MyAppSettings.SaveApplicationDefaults()
         Return dir
     End Function
 
@@ -54,18 +60,19 @@ Friend Module TestEnvironment
     End Property
 
     Private Sub RunMain()
-        Dim finishWizard As New System.Windows.Forms.Timer() With {.Interval = 100}
-        AddHandler finishWizard.Tick,
+        Dim watch As New System.Windows.Forms.Timer() With {.Interval = 100}
+        AddHandler watch.Tick,
             Sub()
                 Dim wizard = Application.OpenForms.OfType(Of frmActivationWizard)().FirstOrDefault()
                 If wizard IsNot Nothing Then
                     FinishWizard(wizard)
                 ElseIf MyAppForms.MainForm.Visible AndAlso MyAppSettings.IsActivated Then
-                    finishWizard.Stop()
+                    watch.Stop()
+                    StartSkin = DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName
                     m_Started.Set()
                 End If
             End Sub
-        finishWizard.Start()
+        watch.Start()
         GetType(frmMain).Assembly.GetType("AlreLor.ReportFabricator.Main").GetMethod("Main").Invoke(Nothing, New Object() {New String() {}})
     End Sub
 
