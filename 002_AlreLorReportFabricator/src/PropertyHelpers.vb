@@ -5,14 +5,21 @@ Imports System.Windows.Forms.Design
 Namespace UI.PropertyGrid
 
     ''' <summary>
-    ''' Picks a folder for a String property with a FolderBrowserDialog.
+    ''' The editors below all open a modal window.
     ''' </summary>
-    Public Class PropertyHelper_SelectFolder
+    Public MustInherit Class ModalTypeEditor
         Inherits UITypeEditor
 
         Public Overrides Function GetEditStyle(context As ITypeDescriptorContext) As UITypeEditorEditStyle
             Return UITypeEditorEditStyle.Modal
         End Function
+    End Class
+
+    ''' <summary>
+    ''' Picks a folder for a String property with a FolderBrowserDialog.
+    ''' </summary>
+    Public Class PropertyHelper_SelectFolder
+        Inherits ModalTypeEditor
 
         Public Overrides Function EditValue(context As ITypeDescriptorContext, provider As IServiceProvider, value As Object) As Object
             Using dlg As New FolderBrowserDialog With {.SelectedPath = If(TryCast(value, String), "")}
@@ -23,56 +30,50 @@ Namespace UI.PropertyGrid
     End Class
 
     ''' <summary>
-    ''' Edits an MS SQL Server connection string through SqlConnectionStringBuilder in a property grid.
+    ''' Edits a connection string through the builder of its provider in a property grid.
     ''' </summary>
-    Public Class PropertyHelper_SqlConnStringBuilder
-        Inherits UITypeEditor
+    Public MustInherit Class ConnectionStringEditor
+        Inherits ModalTypeEditor
 
-        Public Overrides Function GetEditStyle(context As ITypeDescriptorContext) As UITypeEditorEditStyle
-            Return UITypeEditorEditStyle.Modal
-        End Function
+        Protected MustOverride Function CreateBuilder() As System.Data.Common.DbConnectionStringBuilder
+        Protected MustOverride ReadOnly Property Title As String
 
         Public Overrides Function EditValue(context As ITypeDescriptorContext, provider As IServiceProvider, value As Object) As Object
-            Dim builder As New System.Data.SqlClient.SqlConnectionStringBuilder()
+            Dim builder = CreateBuilder()
             Try
                 builder.ConnectionString = If(TryCast(value, String), "")
             Catch ex As ArgumentException ' a malformed string starts from an empty builder
             End Try
-            If GridDialog.Show(provider, builder, "MS SQL Server Connection String") = DialogResult.OK Then Return builder.ConnectionString
+            If GridDialog.Show(provider, builder, Title) = DialogResult.OK Then Return builder.ConnectionString
             Return value
         End Function
     End Class
 
-    ''' <summary>
-    ''' Edits an OleDB connection string through OleDbConnectionStringBuilder in a property grid.
-    ''' </summary>
+    Public Class PropertyHelper_SqlConnStringBuilder
+        Inherits ConnectionStringEditor
+
+        Protected Overrides Function CreateBuilder() As System.Data.Common.DbConnectionStringBuilder
+            Return New System.Data.SqlClient.SqlConnectionStringBuilder()
+        End Function
+
+        Protected Overrides ReadOnly Property Title As String = "MS SQL Server Connection String"
+    End Class
+
     Public Class PropertyHelper_OleDBConnStringBuilder
-        Inherits UITypeEditor
+        Inherits ConnectionStringEditor
 
-        Public Overrides Function GetEditStyle(context As ITypeDescriptorContext) As UITypeEditorEditStyle
-            Return UITypeEditorEditStyle.Modal
+        Protected Overrides Function CreateBuilder() As System.Data.Common.DbConnectionStringBuilder
+            Return New System.Data.OleDb.OleDbConnectionStringBuilder()
         End Function
 
-        Public Overrides Function EditValue(context As ITypeDescriptorContext, provider As IServiceProvider, value As Object) As Object
-            Dim builder As New System.Data.OleDb.OleDbConnectionStringBuilder()
-            Try
-                builder.ConnectionString = If(TryCast(value, String), "")
-            Catch ex As ArgumentException
-            End Try
-            If GridDialog.Show(provider, builder, "OleDB Connection String") = DialogResult.OK Then Return builder.ConnectionString
-            Return value
-        End Function
+        Protected Overrides ReadOnly Property Title As String = "OleDB Connection String"
     End Class
 
     ''' <summary>
     ''' Opens the nested object of a property in a property grid dialog.
     ''' </summary>
     Public Class PropertyHelper_PropertiesDialogBox
-        Inherits UITypeEditor
-
-        Public Overrides Function GetEditStyle(context As ITypeDescriptorContext) As UITypeEditorEditStyle
-            Return UITypeEditorEditStyle.Modal
-        End Function
+        Inherits ModalTypeEditor
 
         Public Overrides Function EditValue(context As ITypeDescriptorContext, provider As IServiceProvider, value As Object) As Object
             If value IsNot Nothing Then

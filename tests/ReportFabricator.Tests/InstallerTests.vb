@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports Xunit
 
 ''' <summary>
@@ -41,7 +40,7 @@ Public Class InstallerTests
         Assert.False(LicenseHelpers.Uninstalled)
         Try
             Assert.Equal(0, RunProgram(TestEnvironment.Home, "uninstallapp"))
-            GetType(MyAppSettings).GetField("m_ConfigurationMenagerP", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, Nothing)
+            ReloadSettings()
             Assert.True(LicenseHelpers.Uninstalled)
         Finally
             LicenseHelpers.Uninstalled = False

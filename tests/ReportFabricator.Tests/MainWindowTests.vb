@@ -15,10 +15,6 @@ Public Class MainWindowTests
         OnUi(Sub() m_Main.RibbonControl1.PerformClick(Item(captionOrTag)))
     End Sub
 
-    Private Function ErrorLines() As Integer
-        Return OutputText().Split({vbLf}, StringSplitOptions.None).Count(Function(l) l.StartsWith("ERROR:"))
-    End Function
-
     <Fact>
     Public Sub StartShowsTheMainWindowAfterActivation()
         Assert.True(MyAppSettings.IsActivated)

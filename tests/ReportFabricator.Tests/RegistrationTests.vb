@@ -62,11 +62,10 @@ Public Class RegistrationTests
     Public Sub SignatureAndPurchaseLink()
         Dim frm = ShowRegisterForm()
         Assert.Equal(Environment.MachineName, Symmetric.QuickDecrypt(OnUi(Function() frm.txtComputerID.Text)))
-        Dim errors As Func(Of Integer) = Function() OutputText().Split({vbLf}, StringSplitOptions.None).Count(Function(l) l.StartsWith("ERROR:"))
-        Dim before As Integer = errors()
+        Dim before As Integer = ErrorLines()
         ' The link hands BuyNowURL to Process.Start, which this machine cannot open.
         OnUi(Sub() frm.LabelControl1.PerformHyperlinkClick())
-        Assert.Equal(before + 1, errors())
+        Assert.Equal(before + 1, ErrorLines())
         OnUi(Sub() frm.Close())
     End Sub
 

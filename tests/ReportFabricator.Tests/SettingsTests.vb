@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports Xunit
 
 Public Class SettingsTests
@@ -7,21 +6,11 @@ Public Class SettingsTests
         Assert.NotNull(TestEnvironment.MainForm)
     End Sub
 
-    ''' <summary>
-    ''' Makes MyAppSettings read the configuration file again, as the next start does.
-    ''' </summary>
-    Private Shared Sub Reload()
-        For Each name In {"m_ConfigurationMenagerP", "m_Defaults", "m_ApplicationState"}
-            GetType(MyAppSettings).GetField(name, BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, Nothing)
-        Next
-        GetType(MyAppSettings).GetField("_Preferences", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, -1L)
-    End Sub
-
     <Fact>
     Public Sub PlainAndEncryptedValuesRoundTripThroughTheFile()
         MyAppSettings.SetAppConfig("TestPlain", "plain value", False)
         MyAppSettings.SetAppConfig("TestSecret", "secret value", True)
-        Reload()
+        ReloadSettings()
 
         Dim file As String = IO.File.ReadAllText(TestEnvironment.ConfigFile)
         Assert.Contains("plain value", file)
@@ -33,7 +22,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub FirstRunDateIsStoredEncryptedAndReadBack()
         Dim first As Date = LicenseHelpers.DateFirstRun
-        Reload()
+        ReloadSettings()
 
         Dim stored As String = MyAppSettings.GetAppConfig("DFR", False)
         Assert.Matches("^[0-9A-F]+$", stored)
@@ -43,11 +32,11 @@ Public Class SettingsTests
     <Fact>
     Public Sub PreferencesFlagsAreStored()
         MyAppSettings.SetPreferencesFlags(MyAppSettings.PreferencesEnum.OpenOutputWindowOnStart, True)
-        Reload()
+        ReloadSettings()
         Assert.True(MyAppSettings.CheckPreferencesFlags(MyAppSettings.PreferencesEnum.OpenOutputWindowOnStart))
 
         MyAppSettings.SetPreferencesFlags(MyAppSettings.PreferencesEnum.OpenOutputWindowOnStart, False)
-        Reload()
+        ReloadSettings()
         Assert.False(MyAppSettings.CheckPreferencesFlags(MyAppSettings.PreferencesEnum.OpenOutputWindowOnStart))
     End Sub
 
@@ -70,7 +59,7 @@ Public Class SettingsTests
         MyAppSettings.ApplicationState.FileSharingWizardPersistantState = "state"
         MyAppSettings.SaveApplicationDefaults()
         MyAppSettings.SaveApplicationState()
-        Reload()
+        ReloadSettings()
 
         Assert.Contains("<FileSharingWizardPersistantState>state<", MyAppSettings.GetAppConfig("ApplicationState", False))
         Assert.Equal("Server=here", MyAppSettings.OtherOptions.SqlServetConnectionString)

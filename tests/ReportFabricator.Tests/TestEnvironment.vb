@@ -143,6 +143,20 @@ Friend Module TestEnvironment
         Return OnUi(Function() MainForm.Output.RichEditControl1.Text)
     End Function
 
+    Public Function ErrorLines() As Integer
+        Return OutputText().Split({vbLf}, StringSplitOptions.None).Count(Function(l) l.StartsWith("ERROR:"))
+    End Function
+
+    ''' <summary>
+    ''' Makes MyAppSettings read the configuration file again, as the next start does.
+    ''' </summary>
+    Public Sub ReloadSettings()
+        For Each name In {"m_ConfigurationMenagerP", "m_Defaults", "m_ApplicationState"}
+            GetType(MyAppSettings).GetField(name, BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, Nothing)
+        Next
+        GetType(MyAppSettings).GetField("_Preferences", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, -1L)
+    End Sub
+
     Public Function TempFile(name As String) As String
         Return Path.Combine(Home, name)
     End Function
