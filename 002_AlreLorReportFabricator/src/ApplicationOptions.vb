@@ -157,8 +157,8 @@ Public Class SmtpClientOptions
         Dim Client = New Net.Mail.SmtpClient(Host, Port)
         Client.EnableSsl = EnableSsl
         Client.UseDefaultCredentials = UseDefaultCredentials
-        ' Credentials are assigned even when the user name, password and domain are all empty.
-        Client.Credentials = New Net.NetworkCredential(UserName, Password, Domain)
+        ' Credentials are assigned only without the default credentials, which they would replace.
+        If Not UseDefaultCredentials Then Client.Credentials = New Net.NetworkCredential(UserName, Password, Domain)
         Return Client
     End Function
 

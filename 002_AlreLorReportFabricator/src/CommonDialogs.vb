@@ -41,6 +41,7 @@ Public Class CommonDialogs
                 MyAppContext.HandleDebugException(ex)
             End Try
         End If
+        fileSharingWizard.Dispose()
         Return result
     End Function
 End Class

@@ -386,7 +386,7 @@ Public Class Helpers
     End Sub
 
     Public Shared Function ReplaceString(sourceString As String, oldValue As String, newValue As String, isCaseSensitive As Boolean) As String
-        Return Regex.Replace(sourceString, Regex.Escape(oldValue), newValue, CType(IIf(Not isCaseSensitive, RegexOptions.IgnoreCase, RegexOptions.None), RegexOptions))
+        Return Regex.Replace(sourceString, Regex.Escape(oldValue), newValue.Replace("$", "$$"), CType(IIf(Not isCaseSensitive, RegexOptions.IgnoreCase, RegexOptions.None), RegexOptions))
     End Function
 
     Public Shared Function ReplaceNonAlphaNumericChars(sourceString As String, replaceWith As String) As String
@@ -457,6 +457,8 @@ Public Class Helpers
         End If
 
         Dim tw As StreamWriter = Nothing
+        ' Values holding the separator, a quote or a line break are quoted, with quotes doubled.
+        Dim Quote = Function(value As String) If(value.IndexOfAny((sepChar & """" & vbCrLf).ToCharArray()) >= 0, """" & value.Replace("""", """""") & """", value)
 
         Try
             For Each table In usingTable
@@ -469,7 +471,7 @@ Public Class Helpers
 
                 For Each column As DataColumn In table.Columns
 
-                    sb.Append(Header).Append(column.ColumnName)
+                    sb.Append(Header).Append(Quote(column.ColumnName))
                     Header = sepChar
 
                 Next
@@ -485,7 +487,7 @@ Public Class Helpers
 
                     For Each column As DataColumn In table.Columns
 
-                        sb.Append(Finalvalue).Append(row(column.ColumnName))
+                        sb.Append(Finalvalue).Append(Quote(row(column.ColumnName).ToString()))
                         Finalvalue = sepChar
 
                     Next
@@ -568,9 +570,10 @@ Public Class Helpers
                         If EmptyClipboard() Then
                             Dim hRes As IntPtr = SetClipboardData(14, hEMF2)
                             bResult = hRes.Equals(hEMF2)
-                            CloseClipboard()
                         End If
+                        CloseClipboard()
                     End If
+                    If Not bResult Then DeleteEnhMetaFile(hEMF2)
                 End If
                 DeleteEnhMetaFile(hEMF)
             End If

@@ -171,10 +171,10 @@ Module Main
                 'Christmas offer - 23rd Dec to 7th Jan
                 If dtNow.Month = 1 Then
                     dtBegin = New Date(dtNow.Year - 1, 12, 23)
-                    dtEnd = New Date(dtNow.Year, 1, 7)
+                    dtEnd = New Date(dtNow.Year, 1, 8)
                 Else
                     dtBegin = New Date(dtNow.Year, 12, 23)
-                    dtEnd = New Date(dtNow.Year + 1, 1, 7)
+                    dtEnd = New Date(dtNow.Year + 1, 1, 8)
                 End If
 
                 If dtNow >= dtBegin AndAlso _
@@ -221,7 +221,7 @@ Module Main
 
                 'yearly spring offer 20th Mar to 25th Mar
                 dtBegin = New Date(dtNow.Year, 3, 20)
-                dtEnd = New Date(dtNow.Year, 3, 25)
+                dtEnd = New Date(dtNow.Year, 3, 26)
 
                 If dtNow >= dtBegin AndAlso _
                    dtNow <= dtEnd Then

@@ -18,7 +18,7 @@ Public Class MarketingHelper
             Case MarketingHelperType.TweetAbout
                 result =
                     "http://twitter.com/home?status=" _
-                     + EscapeUriString("Check this Report Fabricator " _
+                     + EscapeDataString("Check this Report Fabricator " _
                                + "(easy-to-use report designer with a rich set of components for business users) http://goo.gl/xxAuEw " _
                                + " #dataviz")
             Case MarketingHelperType.ShareOnFacebook
@@ -30,7 +30,7 @@ Public Class MarketingHelper
                 result = "http://www.linkedin.com/shareArticle?mini=true&url=" _
                      + EscapeUriString("http://www.vendor.example/report_fabricator.aspx") + "&title=" _
                      + EscapeUriString("Report Fabricator") + "&summary=" _
-                     + EscapeUriString("Check this Report Fabricator " _
+                     + EscapeDataString("Check this Report Fabricator " _
                               + "(easy-to-use report designer with a rich set of components for business users) http://goo.gl/xxAuEw " _
                               + " #dataviz")
         End Select

@@ -79,8 +79,7 @@ Public Class frmMain
                 Output.AppendLine(String.Format("Free trial expires in {0} days.", nLeft))
             End If
 
-            ' Only the disabled button lasts from this block, because the block below sets the
-            ' panel's visibility again in every branch.
+            ' Without a debugger, the block below keeps the panel hidden.
             If MyAppSettings.HideQueryEditor Then
                 MainForm.pnlOutputWindow.Visibility = DevExpress.XtraBars.Docking.DockVisibility.Hidden
                 MainForm.btnShowHideOutputWindow.Enabled = False
@@ -101,7 +100,9 @@ Public Class frmMain
             Else
                 btnTest.Visibility = BarItemVisibility.Never
 
-                If MyAppSettings.CheckPreferencesFlags(MyAppSettings.PreferencesEnum.OpenOutputWindowOnStart) Then
+                If MyAppSettings.HideQueryEditor Then
+                    pnlOutputWindow.Visibility = DevExpress.XtraBars.Docking.DockVisibility.Hidden
+                ElseIf MyAppSettings.CheckPreferencesFlags(MyAppSettings.PreferencesEnum.OpenOutputWindowOnStart) Then
                     pnlOutputWindow.Visibility = DevExpress.XtraBars.Docking.DockVisibility.Visible
                 Else
                     pnlOutputWindow.Visibility = DevExpress.XtraBars.Docking.DockVisibility.AutoHide

@@ -33,6 +33,7 @@ Public Class ucPropertyGrid
     ''' Do a few things when the selected object changes...
     ''' </summary>
     Private Sub grdProperties_DataSourceChanged(ByVal sender As Object, ByVal e As EventArgs) Handles grdProperties.DataSourceChanged
+        If grdProperties.SelectedObject Is Nothing Then Exit Sub
 
         ' Only the exact type matches. A subclass reports its own FullName and gets no helper
         ' setup.

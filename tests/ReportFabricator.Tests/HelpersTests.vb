@@ -14,6 +14,12 @@ Public Class HelpersTests
         Dim file As String = TestEnvironment.TempFile("export.tsv")
         Helpers.DataTable2TSV(ds, file)
         Assert.Equal({"Name" & vbTab & "Total", "First" & vbTab & "7", "Name" & vbTab & "Total", "Second" & vbTab & "7"}, IO.File.ReadAllLines(file))
+
+        Dim quoted As New DataTable()
+        quoted.Columns.Add("Name, Title")
+        quoted.Rows.Add("Smith, ""Jr""")
+        Helpers.DataTable2CSV(quoted, file)
+        Assert.Equal({"""Name, Title""", """Smith, """"Jr"""""""}, IO.File.ReadAllLines(file))
     End Sub
 
     <Fact>

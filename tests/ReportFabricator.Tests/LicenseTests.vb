@@ -53,8 +53,10 @@ Public Class LicenseTests
     <Fact>
     Public Sub MarketingUrlsEscapeEachValue()
         Assert.StartsWith("http://twitter.com/home?status=Check%20this%20Report%20Fabricator", MarketingHelper.GetUrl(MarketingHelper.MarketingHelperType.TweetAbout))
+        Assert.EndsWith("%23dataviz", MarketingHelper.GetUrl(MarketingHelper.MarketingHelperType.TweetAbout))
         Assert.Equal("http://www.facebook.com/sharer/sharer.php?u=http://www.vendor.example/report_fabricator.aspx", MarketingHelper.GetUrl(MarketingHelper.MarketingHelperType.ShareOnFacebook))
         Assert.Contains("&title=Report%20Fabricator&summary=Check%20this", MarketingHelper.GetUrl(MarketingHelper.MarketingHelperType.ShareOnLinkedIn))
+        Assert.EndsWith("%23dataviz", MarketingHelper.GetUrl(MarketingHelper.MarketingHelperType.ShareOnLinkedIn))
         Assert.Equal("", MarketingHelper.GetUrl(CType(99, MarketingHelper.MarketingHelperType)))
     End Sub
 

@@ -48,9 +48,12 @@ Public Class ReportTests
     End Function
 
     <Fact>
-    Public Sub NewReportOpensTheDesignerMaximized()
+    Public Sub EachNewReportOpensItsOwnDesigner()
         Dim frm = Click("NewReport")
         Assert.True(OnUi(Function() frm.Visible))
+        Dim second = Click("NewReport")
+        Assert.NotSame(frm, second)
+        CloseForm(second)
         Assert.Empty(OnUi(Function() frm.ReportDesigner1.ActiveReport.Labels))
         CloseForm(frm)
     End Sub
