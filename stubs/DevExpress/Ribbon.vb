@@ -49,10 +49,33 @@ Namespace DevExpress.XtraBars.Ribbon
         End Sub
     End Class
 
-    Public Class RibbonPageGroup
+    ''' <summary>Caption and visibility shared by ribbon pages and their groups; each change redraws the menu bar.</summary>
+    Public MustInherit Class RibbonTextComponent
         Inherits Component
         Private m_Text As String = ""
         Private m_Visible As Boolean = True
+
+        Public Property Text As String
+            Get
+                Return m_Text
+            End Get
+            Set(value As String)
+                m_Text = If(value, "") : BarNotify.Raise(Me)
+            End Set
+        End Property
+
+        Public Property Visible As Boolean
+            Get
+                Return m_Visible
+            End Get
+            Set(value As Boolean)
+                m_Visible = value : BarNotify.Raise(Me)
+            End Set
+        End Property
+    End Class
+
+    Public Class RibbonPageGroup
+        Inherits RibbonTextComponent
 
         Public ReadOnly Property ItemLinks As New BarItemLinkCollection()
         Public Property Name As String
@@ -60,24 +83,6 @@ Namespace DevExpress.XtraBars.Ribbon
         Public Property Glyph As Image
         Public Property ShowCaptionButton As Boolean = True
         Public Property SuperTip As SuperToolTip
-
-        Public Property Text As String
-            Get
-                Return m_Text
-            End Get
-            Set(value As String)
-                m_Text = If(value, "") : BarNotify.Raise(Me)
-            End Set
-        End Property
-
-        Public Property Visible As Boolean
-            Get
-                Return m_Visible
-            End Get
-            Set(value As Boolean)
-                m_Visible = value : BarNotify.Raise(Me)
-            End Set
-        End Property
     End Class
 
     Public Class RibbonPageGroupCollection
@@ -85,32 +90,12 @@ Namespace DevExpress.XtraBars.Ribbon
     End Class
 
     Public Class RibbonPage
-        Inherits Component
-        Private m_Text As String = ""
-        Private m_Visible As Boolean = True
+        Inherits RibbonTextComponent
 
         Public ReadOnly Property Groups As New RibbonPageGroupCollection()
         Public Property Name As String
         Public Property Image As Image
         Public Property MergeOrder As Integer
-
-        Public Property Text As String
-            Get
-                Return m_Text
-            End Get
-            Set(value As String)
-                m_Text = If(value, "") : BarNotify.Raise(Me)
-            End Set
-        End Property
-
-        Public Property Visible As Boolean
-            Get
-                Return m_Visible
-            End Get
-            Set(value As Boolean)
-                m_Visible = value : BarNotify.Raise(Me)
-            End Set
-        End Property
     End Class
 
     Public Class RibbonPageCollection
