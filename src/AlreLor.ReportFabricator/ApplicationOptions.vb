@@ -6,7 +6,7 @@ Imports AlreLor.ReportFabricator.UI.PropertyGrid
 ''' decide where each property is shown and how it is edited.
 ''' </summary>
 Public Class ApplicationOptions
-    Private m_DefaultLplFilesFolder As String = ""
+    Private m_DefaultUserFilesFolder As String = ""
 
     <Category("Default Folders")>
     <DisplayName("User Files Folder")>
@@ -17,15 +17,15 @@ Public Class ApplicationOptions
             ' A Nothing value also matches here, since VB treats a Nothing string as equal to "".
             ' Unlike the other two folders, the default is written into the field, so after the
             ' first read the field is no longer empty.
-            If m_DefaultLplFilesFolder = "" Then
+            If m_DefaultUserFilesFolder = "" Then
                 ' The default ends with a backslash. Values set by the user are stored as given,
                 ' with or without one.
-                m_DefaultLplFilesFolder = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "Report Fabricator\")
+                m_DefaultUserFilesFolder = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "Report Fabricator\")
             End If
-            Return m_DefaultLplFilesFolder
+            Return m_DefaultUserFilesFolder
         End Get
         Set(ByVal value As String)
-            m_DefaultLplFilesFolder = value
+            m_DefaultUserFilesFolder = value
         End Set
     End Property
 
@@ -50,7 +50,7 @@ Public Class ApplicationOptions
         End Set
     End Property
 
-    Private m_LplLogOutputFolder As String = ""
+    Private m_LplAppDataFolder As String = ""
     <Category("Default Folders")>
     <DisplayName("Application Data Folder")>
     <Description("Folder where LPL writes log files, backups and other application data. By default this folder is located in My Documents")>
@@ -59,14 +59,14 @@ Public Class ApplicationOptions
         Get
             ' Same rule as the output folder: an empty field means the AppData folder under the
             ' user's documents folder.
-            If m_LplLogOutputFolder = "" Then
+            If m_LplAppDataFolder = "" Then
                 Return IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "Report Fabricator\AppData\")
             Else
-                Return m_LplLogOutputFolder
+                Return m_LplAppDataFolder
             End If
         End Get
         Set(ByVal value As String)
-            m_LplLogOutputFolder = value
+            m_LplAppDataFolder = value
         End Set
     End Property
 

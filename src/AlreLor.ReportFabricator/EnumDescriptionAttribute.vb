@@ -12,8 +12,8 @@ Public Class EnumDescriptionAttribute
 
 #Region "Constructors"
 
-    Sub New(ByVal strPrinterName As String)
-        Me.m_strDescription = strPrinterName
+    Sub New(ByVal strDescription As String)
+        Me.m_strDescription = strDescription
     End Sub
 
 #End Region

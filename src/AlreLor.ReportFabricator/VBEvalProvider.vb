@@ -61,7 +61,7 @@ Public Class VBEvalProvider
         ' Cleared first so errors from an earlier call are not reported for this one.
         m_oCompilerErrors.Clear()
 
-        Dim loCSharp As New Microsoft.VisualBasic.VBCodeProvider
+        Dim loVBProvider As New Microsoft.VisualBasic.VBCodeProvider
         Dim loParameters As New CompilerParameters
         Dim loResults As CompilerResults
 
@@ -111,7 +111,7 @@ Public Class VBEvalProvider
             sb.Append(vbCode)
         End If
 
-        loResults = loCSharp.CompileAssemblyFromSource(loParameters, sb.ToString())
+        loResults = loVBProvider.CompileAssemblyFromSource(loParameters, sb.ToString())
 
         ' *** Return any errors that may have occured
         If loResults.Errors.Count <> 0 Then
