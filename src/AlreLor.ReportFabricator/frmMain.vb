@@ -317,7 +317,7 @@ Public Class frmMain
         End Try
     End Sub
 
-    Private Sub galSkins_GalleryItemClick(sender As Object, e As GalleryItemClickEventArgs) Handles galMenuSkins.GalleryItemClick
+    Private Sub galMenuSkins_GalleryItemClick(sender As Object, e As GalleryItemClickEventArgs) Handles galMenuSkins.GalleryItemClick
         Try
 
             ' The gallery item's Tag holds the skin name that is saved as the application style.
@@ -330,7 +330,7 @@ Public Class frmMain
     End Sub
 
 
-    Private Sub Form1_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
+    Private Sub frmMain_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
 
         Dim objFileNames() As String
         objFileNames = CType(e.Data.GetData(DataFormats.FileDrop, True), String())
@@ -340,7 +340,7 @@ Public Class frmMain
         Next objFileName
     End Sub
 
-    Private Sub Form1_DragEnter(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
+    Private Sub frmMain_DragEnter(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
         ' Only file drops get an effect. Without one DragDrop is not raised, so the handler below
         ' always receives file names.
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then e.Effect = DragDropEffects.Copy
@@ -538,7 +538,7 @@ Public Class frmMain
         ' Ticks are reduced modulo Integer.MaxValue so the seed fits an Integer.
         Dim rnd1 As New Random(CInt(DateTime.Now.Ticks Mod Integer.MaxValue))
 
-        Dim frm As Form = New frmDiscountOffer() With {
+        Dim frm As New frmDiscountOffer() With {
             .Owner = Me,
             .StartPosition = FormStartPosition.CenterScreen
         }
@@ -576,7 +576,7 @@ Public Class frmMain
             End If
         End If
 
-        CType(frm, frmDiscountOffer).DiscounType = m_DiscounType
+        frm.DiscounType = m_DiscounType
 
         Return frm.ShowDialog()
 
