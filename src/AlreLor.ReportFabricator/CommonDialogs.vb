@@ -27,7 +27,7 @@ Public Class CommonDialogs
             MyAppContext.HandleDebugException(ex)
         End Try
 
-        Dim result As DialogResult = CType(fileSharingWizard, Form).ShowDialog()
+        Dim result As DialogResult = fileSharingWizard.ShowDialog()
         If result = Windows.Forms.DialogResult.OK Then
             '
             ' Store values

@@ -154,9 +154,7 @@ Public Class Helpers
 
         Dim yd As New YAXSerializer(tp, YAXExceptionHandlingPolicies.DoNotThrow)
 
-        Dim nobj As Object = yd.Deserialize(obdump)
-
-        Return nobj
+        Return yd.Deserialize(obdump)
 
     End Function
 
@@ -563,9 +561,9 @@ Public Class Helpers
         Public Shared Function PutEnhMetafileOnClipboard(hWnd As IntPtr, mf As Imaging.Metafile) As Boolean
             Dim bResult As Boolean = False
             Dim hEMF As IntPtr = mf.GetHenhmetafile()
-            If Not hEMF.Equals(New IntPtr(0)) Then
-                Dim hEMF2 As IntPtr = CopyEnhMetaFile(hEMF, New IntPtr(0))
-                If Not hEMF2.Equals(New IntPtr(0)) Then
+            If Not hEMF.Equals(IntPtr.Zero) Then
+                Dim hEMF2 As IntPtr = CopyEnhMetaFile(hEMF, IntPtr.Zero)
+                If Not hEMF2.Equals(IntPtr.Zero) Then
                     If OpenClipboard(hWnd) Then
                         If EmptyClipboard() Then
                             Dim hRes As IntPtr = SetClipboardData(14, hEMF2)

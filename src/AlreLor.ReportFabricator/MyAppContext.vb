@@ -236,18 +236,6 @@ Public NotInheritable Class MyAppContext
                 If System.Diagnostics.Debugger.IsAttached OrElse _
                    MyAppSettings.DebugMode Then
 
-                    Dim msgB, msgD As String
-
-                    If System.Diagnostics.Debugger.IsAttached OrElse _
-                       MyAppSettings.DebugMode Then
-
-                        msgB = exc.ToString()
-                        msgD = exc.ToString()
-                    Else
-                        msgB = exc.Message
-                        msgD = exc.Message
-                    End If
-
                     MyAppForms.MainForm.Output.AppendDebug("DEBUG: " & msgDebug)
                     MyAppForms.MainForm.Output.AppendDebugLine(exc.ToString())
 
@@ -266,18 +254,6 @@ Public NotInheritable Class MyAppContext
             Try
                 If System.Diagnostics.Debugger.IsAttached OrElse _
                    MyAppSettings.DebugMode Then
-
-                    Dim msgB, msgD As String
-
-                    If System.Diagnostics.Debugger.IsAttached OrElse _
-                       MyAppSettings.DebugMode Then
-
-                        msgB = exc.ToString()
-                        msgD = exc.ToString()
-                    Else
-                        msgB = exc.Message
-                        msgD = exc.Message
-                    End If
 
                     MyAppForms.MainForm.Output.AppendDebug("DEBUG: ")
                     MyAppForms.MainForm.Output.AppendDebugLine(exc.ToString())

@@ -32,8 +32,7 @@ Public Class PrintingTextLink
     Protected Overrides Sub CreateDetail(graph As DevExpress.XtraPrinting.BrickGraphics)
         ' A fixed 500 by 50 area at the top-left. It does not grow with the length of Text.
         Dim r As New RectangleF(0, 0, 500, 50)
-        Dim val = Text
-        graph.DrawString(val, Color.Black, r, DevExpress.XtraPrinting.BorderSide.None)
+        graph.DrawString(Text, Color.Black, r, DevExpress.XtraPrinting.BorderSide.None)
     End Sub
 
 End Class
